@@ -1,0 +1,65 @@
+Partial Class capitaniaPermisoSalida
+    Inherits MdlGeneralesEX.DefaultForm
+    Implements MdlGeneralesEX.MFB
+
+    Friend WithEvents txtTRN As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtBuque As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents buscaPatente As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtTRB As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtVID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblFechadeFondeo As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtFechaSalida As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UcArchivos1 As MdlGeneralesEX.ucArchivos
+    Friend WithEvents txtCargaPuerto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents totalCarga As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents totalPasajeros As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel34 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents txtNidCarta As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents btnVerDocumento As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtNota As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel32 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel36 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel35 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel30 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtCaladoPopa As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtCaladoProa As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents txtRemolcadores As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel37 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents txtCodigoSalida As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lbCodigo As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraButton1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txtNombre As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel48 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtEdo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel49 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel47 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtRefAlfa As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel46 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtArchivo As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel45 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel43 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtCiudad As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel42 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtTelefono As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel41 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtCp As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel38 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtColonia As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel39 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txtDomicilio As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel40 As Infragistics.Win.Misc.UltraLabel
+End Class
