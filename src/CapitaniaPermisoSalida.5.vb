@@ -77,15 +77,15 @@ Partial Public Class capitaniaPermisoSalida
             '/////////datos de facturacion//////////
 
             txtFac.Text = gobjEJBDocumento.captpermisoentrada(0).facturarNombre
-            ' This billing block runs after the exit-permit block, so txtRfc here and txtEstado a
-            ' few lines below replace the values set earlier from other sources.
+            ' This billing block runs after the exit-permit block, so txtRfc here replaces the value
+            ' set earlier from the exit permit.
             txtRfc.Text = gobjEJBDocumento.captpermisoentrada(0).rfc
             txtDomicilio.Text = gobjEJBDocumento.captpermisoentrada(0).domicilio
             txtColonia.Text = gobjEJBDocumento.captpermisoentrada(0).colonia
             txtCp.Text = gobjEJBDocumento.captpermisoentrada(0).cp
             txtTelefono.Text = gobjEJBDocumento.captpermisoentrada(0).telefono
             txtCiudad.Text = gobjEJBDocumento.captpermisoentrada(0).ciudad
-            txtEstado.Text = gobjEJBDocumento.captpermisoentrada(0).estado
+            txtEdo.Text = gobjEJBDocumento.captpermisoentrada(0).estado
             txtref.Text = gobjEJBDocumento.captpermisoentrada(0).refNumerica
             txtRefAlfa.Text = gobjEJBDocumento.captpermisoentrada(0).refAlfanumerica
             txtImporte.Text = gobjEJBDocumento.captpermisoentrada(0).importe
@@ -103,7 +103,7 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Private Sub BarraSuperior1_ApiIncidencias_Click() Handles BarraSuperior1.ApiIncidencias_Click
-
+        mostrarIncidencias(gobjEJBDocumento)
     End Sub
 
     Private Sub documentoAduanaMultTraspaleo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -116,7 +116,7 @@ Partial Public Class capitaniaPermisoSalida
     ''' The vessel name can be typed only while no voyage id is set. Once a voyage is chosen, the
     ''' name comes from the voyage.
     ''' </summary>
-    Private Sub txtVID_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtVID_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtVID.ValueChanged
         If txtVID.Text = "" Then
             txtBuque.ReadOnly = False
         Else

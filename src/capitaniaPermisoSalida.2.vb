@@ -225,7 +225,11 @@ Partial Public Class capitaniaPermisoSalida
         End If
 
     End Sub
-    Sub Nuevo()
+    ''' <summary>
+    ''' Starts a new permit. With blnLimpiar False the form's fields stay, as Copiar needs; only the
+    ''' attached files go, since the new permit needs its own.
+    ''' </summary>
+    Sub Nuevo(Optional ByVal blnLimpiar As Boolean = True)
         ' The current document is replaced before the permission check, so a refused user is left
         ' with an empty document object.
         gobjEJBDocumento = New ClsDocumento
@@ -238,7 +242,11 @@ Partial Public Class capitaniaPermisoSalida
             mdlGenerales.habilitaDeshabilitaControles(Me, True)
 
             gEstadoDocumentoActual = enumEstadoDeDocumento.estadoNuevo
-            mdlGenerales.limpiarControles(Me)
+            If blnLimpiar Then
+                mdlGenerales.limpiarControles(Me)
+            Else
+                UcArchivos1.agregarArchivos(Nothing)
+            End If
             ' The departure date cannot be earlier than the day the draft is started.
             txtFechaSalida.MinDate = Date.Today
 
@@ -357,8 +365,11 @@ Partial Public Class capitaniaPermisoSalida
         Cursor = Cursors.Default
     End Sub
 
+    ''' <summary>
+    ''' Starts a new permit from the open one, keeping its fields. A user of company "10" is refused
+    ''' as in Nuevo.
+    ''' </summary>
     Sub Copiar()
-
-
+        Nuevo(False)
     End Sub
 End Class

@@ -185,7 +185,7 @@ Partial Public Class capitaniaPermisoSalida
         Aprobar()
     End Sub
     Private Sub BarraSuperior1_ApiAutoasignar_Click() Handles BarraSuperior1.ApiAutoasignar_Click
-
+        Autoasignar("", "")
     End Sub
 
     Private Sub BarraSuperior1_ApiCerrar_Click() Handles BarraSuperior1.ApiCerrar_Click
@@ -193,7 +193,7 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Private Sub BarraSuperior1_ApiCopiarDocumento_Click() Handles BarraSuperior1.ApiCopiarDocumento_Click
-
+        Copiar()
     End Sub
 
     Private Sub BarraSuperior1_ApiDer_Click() Handles BarraSuperior1.ApiDer_Click
@@ -235,12 +235,17 @@ Partial Public Class capitaniaPermisoSalida
 
         ValidaCampos = 0
 
-        ' The output code is required only when nidempresa equals "10". For any other value it may
-        ' stay empty.
+        ' The output code and the payment reference are required only when nidempresa equals "10",
+        ' the only company that can type them. For any other value they may stay empty.
         If PAR_ValidaUsuario.nidempresa.Equals("10") Then
 
             If txtCodigoSalida.Text.Trim.Length = 0 Then
                 errorProviderForm.SetError(txtCodigoSalida, "Debe Capturar el Codigo")
+                ValidaCampos = 1
+            End If
+
+            If txtref.Text.Trim.Length = 0 Then
+                errorProviderForm.SetError(txtref, "Verifique este campo")
                 ValidaCampos = 1
             End If
 
@@ -411,13 +416,8 @@ Partial Public Class capitaniaPermisoSalida
             ValidaCampos = 1
         End If
 
-        If txtEstado.Text.Trim.Length = 0 Then
-            errorProviderForm.SetError(txtEstado, "Verifique este campo")
-            ValidaCampos = 1
-        End If
-
-        If txtref.Text.Trim.Length = 0 Then
-            errorProviderForm.SetError(txtref, "Verifique este campo")
+        If txtEdo.Text.Trim.Length = 0 Then
+            errorProviderForm.SetError(txtEdo, "Verifique este campo")
             ValidaCampos = 1
         End If
 

@@ -124,7 +124,7 @@ Partial Public Class capitaniaPermisoSalida
             gobjEJBDocumento.captpermisoentrada(0).telefono = txtTelefono.Text
             gobjEJBDocumento.captpermisoentrada(0).ciudad = txtCiudad.Text
             gobjEJBDocumento.captpermisoentrada(0).nombre = txtNombre.Text
-            gobjEJBDocumento.captpermisoentrada(0).estado = txtEstado.Text
+            gobjEJBDocumento.captpermisoentrada(0).estado = txtEdo.Text
             gobjEJBDocumento.captpermisoentrada(0).refNumerica = txtref.Text
             gobjEJBDocumento.captpermisoentrada(0).refAlfanumerica = txtRefAlfa.Text
             gobjEJBDocumento.captpermisoentrada(0).importe = txtImporte.Text
@@ -275,7 +275,7 @@ Partial Public Class capitaniaPermisoSalida
                 gobjEJBDocumento.captpermisoentrada(0).telefono = txtTelefono.Text
                 gobjEJBDocumento.captpermisoentrada(0).ciudad = txtCiudad.Text
                 gobjEJBDocumento.captpermisoentrada(0).nombre = txtNombre.Text
-                gobjEJBDocumento.captpermisoentrada(0).estado = txtEstado.Text
+                gobjEJBDocumento.captpermisoentrada(0).estado = txtEdo.Text
                 gobjEJBDocumento.captpermisoentrada(0).refNumerica = txtref.Text
                 gobjEJBDocumento.captpermisoentrada(0).refAlfanumerica = txtRefAlfa.Text
                 gobjEJBDocumento.captpermisoentrada(0).importe = txtImporte.Text
