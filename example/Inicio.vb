@@ -21,6 +21,9 @@ Module Inicio
         Dim wPrincipal As New Principal
         FPrincipal = wPrincipal
         Dim wForma As New CapitaniaPermisoSalida.capitaniaPermisoSalida With {.MdiParent = wPrincipal}
+        ' Shown first, so that the form binds its catalogues before Init loads a permit into them.
+        wPrincipal.Show()
+        wForma.Show()
         If args.Length = 1 Then
             wForma.Init(enumEstadoDeDocumento.estadoNuevo, enumTipoDocumento.permisoSalida, enumRolesUsuario.Capturista, 0, wPrincipal, enumAccionesDeDocumento.Nuevo)
         Else
@@ -32,7 +35,6 @@ Module Inicio
             Dim wAccion As enumAccionesDeDocumento = If(args.Length > 2, [Enum].Parse(GetType(enumAccionesDeDocumento), args(2), True), enumAccionesDeDocumento.Ver)
             wForma.Init(wPermiso.estado_documento, enumTipoDocumento.permisoSalida, enumRolesUsuario.Capturista, CInt(wPermiso.nid), wPrincipal, wAccion)
         End If
-        wForma.Show()
         Application.Run(wPrincipal)
     End Sub
 

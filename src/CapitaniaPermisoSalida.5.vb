@@ -77,9 +77,7 @@ Partial Public Class capitaniaPermisoSalida
             '/////////datos de facturacion//////////
 
             txtFac.Text = gobjEJBDocumento.captpermisoentrada(0).facturarNombre
-            ' This billing block runs after the exit-permit block, so txtRfc here replaces the value
-            ' set earlier from the exit permit.
-            txtRfc.Text = gobjEJBDocumento.captpermisoentrada(0).rfc
+            UltraTextEditor1.Text = gobjEJBDocumento.captpermisoentrada(0).rfc
             txtDomicilio.Text = gobjEJBDocumento.captpermisoentrada(0).domicilio
             txtColonia.Text = gobjEJBDocumento.captpermisoentrada(0).colonia
             txtCp.Text = gobjEJBDocumento.captpermisoentrada(0).cp

@@ -258,6 +258,8 @@ Partial Public Class capitaniaPermisoSalida
             BarraSuperior1.tlbarBtnDer.Visible = False
             btnVerDocumento.Visible = False
             btnCarta.Visible = True
+            ' The read-only view, which Init shows before this runs, leaves the note locked.
+            txtNota.ReadOnly = False
 
             ' Both are re-run because the state has just changed to estadoNuevo.
             Call habilitarDeshabilitarCaptura()

@@ -386,8 +386,8 @@ Partial Public Class capitaniaPermisoSalida
             ValidaCampos = 1
         End If
 
-        If txtRfc.Text.Trim.Length = 0 Then
-            errorProviderForm.SetError(txtRfc, "Verifique este campo")
+        If UltraTextEditor1.Text.Trim.Length = 0 Then
+            errorProviderForm.SetError(UltraTextEditor1, "Verifique este campo")
             ValidaCampos = 1
         End If
 
@@ -420,12 +420,6 @@ Partial Public Class capitaniaPermisoSalida
             errorProviderForm.SetError(txtEdo, "Verifique este campo")
             ValidaCampos = 1
         End If
-
-        If txtNombre.Text.Trim.Length = 0 Then
-            errorProviderForm.SetError(txtNombre, "Verifique este campo")
-            ValidaCampos = 1
-        End If
-
 
         If txtEstado.Text.Trim.Length = 0 Then
             errorProviderForm.SetError(txtEstado, "Verifique este campo")

@@ -117,7 +117,7 @@ Partial Public Class capitaniaPermisoSalida
             ' assumes that array already has an element at index 0, because nothing in this method
             ' allocates it.
             gobjEJBDocumento.captpermisoentrada(0).facturarNombre = txtFac.Text
-            gobjEJBDocumento.captpermisoentrada(0).rfc = txtRfc.Text
+            gobjEJBDocumento.captpermisoentrada(0).rfc = UltraTextEditor1.Text
             gobjEJBDocumento.captpermisoentrada(0).domicilio = txtDomicilio.Text
             gobjEJBDocumento.captpermisoentrada(0).colonia = txtColonia.Text
             gobjEJBDocumento.captpermisoentrada(0).cp = txtCp.Text
@@ -268,7 +268,7 @@ Partial Public Class capitaniaPermisoSalida
                 ' As in the update path, captpermisoentrada(0) must already exist. The ReDim above
                 ' allocates only cappermisosalida.
                 gobjEJBDocumento.captpermisoentrada(0).facturarNombre = txtFac.Text
-                gobjEJBDocumento.captpermisoentrada(0).rfc = txtRfc.Text
+                gobjEJBDocumento.captpermisoentrada(0).rfc = UltraTextEditor1.Text
                 gobjEJBDocumento.captpermisoentrada(0).domicilio = txtDomicilio.Text
                 gobjEJBDocumento.captpermisoentrada(0).colonia = txtColonia.Text
                 gobjEJBDocumento.captpermisoentrada(0).cp = txtCp.Text

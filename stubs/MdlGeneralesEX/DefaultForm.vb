@@ -161,11 +161,18 @@ Namespace MdlGeneralesEX
             MyBase.New()
             Dock = DockStyle.Bottom
             GripStyle = ToolStripGripStyle.Hidden
-            Font = New Font("Microsoft Sans Serif", 8.25!)
+            Font = New Font("Microsoft Sans Serif", 7.5!)
+            Padding = New Padding(0)
+            CanOverflow = False
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            PerformLayout()
         End Sub
 
         Private Function boton(ByVal texto As String, ByVal accion As Action) As ToolStripButton
-            Dim wBoton As New ToolStripButton(texto)
+            Dim wBoton As New ToolStripButton(texto) With {.Margin = New Padding(0)}
             AddHandler wBoton.Click, Sub() accion()
             Items.Add(wBoton)
             Return wBoton

@@ -82,11 +82,9 @@ Namespace MdlGeneralesEX
             Return If(PAR_ValidaUsuario.roles.Contains(rol.ToString()), PAR_ControlMensajes.RespuestaCorrecta, "SIN ROL " & rol.ToString())
         End Function
 
+        ''' <summary>Clears the mark of every control: the form's provider holds them all.</summary>
         Public Sub limpiarMensajeroDeError(ByVal forma As Control, ByVal proveedor As ErrorProvider)
-            For Each wControl As Control In forma.Controls
-                proveedor.SetError(wControl, "")
-                limpiarMensajeroDeError(wControl, proveedor)
-            Next
+            proveedor.Clear()
         End Sub
 
         ''' <summary>
