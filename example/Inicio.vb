@@ -4,7 +4,7 @@
 ''' and, whenever the form closes, lists the stored permits on standard output.
 ''' Arguments: user id, then optionally a permit's nid and an action (Ver when omitted).
 ''' </summary>
-Module Inicio
+Public Module Inicio
 
     <STAThread()>
     Sub Main(ByVal args() As String)
@@ -12,31 +12,38 @@ Module Inicio
             Console.Error.WriteLine("Uso: PermisoSalida.exe <usuario> [nid del permiso [accion]]")
             Environment.Exit(2)
         End If
-        PAR_ValidaUsuario = WS_WSEDIV2ControlEJB.ConsultaUsuario(args(0))
-        If PAR_ValidaUsuario Is Nothing Then
-            Console.Error.WriteLine("No existe el usuario " & args(0))
+        Try
+            Application.EnableVisualStyles()
+            Application.Run(Abre(args(0), If(args.Length > 1, args(1), Nothing), If(args.Length > 2, args(2), "Ver")).MdiParent)
+        Catch ex As ArgumentException
+            Console.Error.WriteLine(ex.Message)
             Environment.Exit(1)
-        End If
-        Application.EnableVisualStyles()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Signs in the user and opens the main window with the permit form in it: a new permit without a
+    ''' nid, else the stored permit in its stored state, with the action named.
+    ''' </summary>
+    Public Function Abre(ByVal usuario As String, Optional ByVal nid As String = Nothing, Optional ByVal accion As String = "Ver") As CapitaniaPermisoSalida.capitaniaPermisoSalida
+        PAR_ValidaUsuario = WS_WSEDIV2ControlEJB.ConsultaUsuario(usuario)
+        If PAR_ValidaUsuario Is Nothing Then Throw New ArgumentException("No existe el usuario " & usuario)
         Dim wPrincipal As New Principal
         FPrincipal = wPrincipal
         Dim wForma As New CapitaniaPermisoSalida.capitaniaPermisoSalida With {.MdiParent = wPrincipal}
         ' Shown first, so that the form binds its catalogues before Init loads a permit into them.
         wPrincipal.Show()
         wForma.Show()
-        If args.Length = 1 Then
+        If nid Is Nothing Then
             wForma.Init(enumEstadoDeDocumento.estadoNuevo, enumTipoDocumento.permisoSalida, enumRolesUsuario.Capturista, 0, wPrincipal, enumAccionesDeDocumento.Nuevo)
         Else
-            Dim wPermiso As ClsDocumento = Array.Find(wPrincipal.permisos(), Function(d) d.nid = args(1))
-            If wPermiso Is Nothing Then
-                Console.Error.WriteLine("No existe el permiso " & args(1))
-                Environment.Exit(1)
-            End If
-            Dim wAccion As enumAccionesDeDocumento = If(args.Length > 2, [Enum].Parse(GetType(enumAccionesDeDocumento), args(2), True), enumAccionesDeDocumento.Ver)
-            wForma.Init(wPermiso.estado_documento, enumTipoDocumento.permisoSalida, enumRolesUsuario.Capturista, CInt(wPermiso.nid), wPrincipal, wAccion)
+            Dim wPermiso As ClsDocumento = Array.Find(wPrincipal.permisos(), Function(d) d.nid = nid)
+            If wPermiso Is Nothing Then Throw New ArgumentException("No existe el permiso " & nid)
+            wForma.Init(wPermiso.estado_documento, enumTipoDocumento.permisoSalida, enumRolesUsuario.Capturista, CInt(nid), wPrincipal,
+                        [Enum].Parse(GetType(enumAccionesDeDocumento), accion, True))
         End If
-        Application.Run(wPrincipal)
-    End Sub
+        Return wForma
+    End Function
 
 End Module
 

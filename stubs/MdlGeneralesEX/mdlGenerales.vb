@@ -116,10 +116,10 @@ Namespace MdlGeneralesEX
 
         ''' <summary>A window listing the rows of a table.</summary>
         Friend Function ventanaDeLista(ByVal titulo As String, ByVal tabla As DataTable) As Form
-            Dim wVentana As New Form With {.Text = titulo, .Size = New Size(560, 320), .StartPosition = FormStartPosition.CenterScreen}
+            Dim wVentana As New Form With {.Text = titulo, .Size = New Size(720, 320), .StartPosition = FormStartPosition.CenterScreen}
             Dim wLista As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .MultiSelect = False, .HideSelection = False}
             For Each wColumna As DataColumn In tabla.Columns
-                wLista.Columns.Add(wColumna.ColumnName, 130)
+                wLista.Columns.Add(wColumna.ColumnName, 170)
             Next
             For Each wFila As DataRow In tabla.Rows
                 wLista.Items.Add(New ListViewItem(Array.ConvertAll(wFila.ItemArray, Function(v) CStr(v))))
