@@ -59,11 +59,10 @@ Namespace MdlGeneralesEX
             Return gobjEJBDocumento.nidAutoasignadoActual = wUsuario.nidusuario
         End Function
 
-        ''' <summary>True unless another user of the company holds the document.</summary>
+        ''' <summary>True unless another user of the company holds the document (the form reports it itself).</summary>
         Public Function validaAutoAsignacion(ByVal pblnMostrarMensaje As Boolean) As Boolean
             Dim wAsignado As String = WS_WSEDIV2ControlEJB.AsignadoA(gobjEJBDocumento.nid, PAR_ValidaUsuario.nidempresa)
-            validaAutoAsignacion = wAsignado Is Nothing OrElse wAsignado = PAR_ValidaUsuario.nidusuario
-            If Not validaAutoAsignacion AndAlso pblnMostrarMensaje Then MsgBox("El documento esta siendo operado por otro usuario")
+            Return wAsignado Is Nothing OrElse wAsignado = PAR_ValidaUsuario.nidusuario
         End Function
 
         ''' <summary>Seals the stored document for the signed-in user and keeps the signature on the open one.</summary>
