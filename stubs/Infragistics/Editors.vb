@@ -28,9 +28,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 Return _appearance
             End Get
             Set(value As Appearance)
-                _appearance = If(value, New Appearance)
-                ApplyColors(Me, _appearance)
-                Invalidate()
+                _appearance = Adopta(Me, value)
             End Set
         End Property
 
@@ -208,9 +206,7 @@ Namespace Infragistics.Win.UltraWinEditors
                 Return _appearance
             End Get
             Set(value As Appearance)
-                _appearance = If(value, New Appearance)
-                ApplyColors(Me, _appearance)
-                Invalidate()
+                _appearance = Adopta(Me, value)
             End Set
         End Property
 

@@ -21,10 +21,8 @@ Namespace Infragistics.Win.Misc
                 Return _appearance
             End Get
             Set(value As Appearance)
-                _appearance = If(value, New Appearance)
-                ApplyColors(Me, _appearance)
+                _appearance = Adopta(Me, value)
                 Image = _appearance.Image
-                Invalidate()
             End Set
         End Property
 
@@ -72,9 +70,7 @@ Namespace Infragistics.Win.Misc
                 Return _appearance
             End Get
             Set(value As Appearance)
-                _appearance = If(value, New Appearance)
-                ApplyColors(Me, _appearance)
-                Invalidate()
+                _appearance = Adopta(Me, value)
             End Set
         End Property
 
@@ -118,8 +114,7 @@ Namespace Infragistics.Win.Misc
                 Return _appearance
             End Get
             Set(value As Appearance)
-                _appearance = If(value, New Appearance)
-                ApplyColors(Me, _appearance)
+                _appearance = Adopta(Me, value)
             End Set
         End Property
 

@@ -112,6 +112,14 @@ Namespace Infragistics.Win
             Return Color.Empty
         End Function
 
+        ''' <summary>The appearance a control is given (a new one for Nothing), its colours applied at once.</summary>
+        Friend Function Adopta(c As Control, a As Appearance) As Appearance
+            Dim wAppearance = If(a, New Appearance)
+            ApplyColors(c, wAppearance)
+            c.Invalidate()
+            Return wAppearance
+        End Function
+
         ''' <summary>Sets the control's colours from the appearance (the disabled back colour while disabled).</summary>
         Friend Sub ApplyColors(c As Control, a As Appearance)
             Dim back = If(a.BackColorAlpha = Alpha.Transparent, Color.Transparent, a.BackColor)
