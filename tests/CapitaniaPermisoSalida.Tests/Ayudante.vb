@@ -81,14 +81,24 @@ Public MustInherit Class PruebaDeForma
         Return wNid
     End Function
 
-    ''' <summary>A permit approved by the authority user, who gave it its departure code and reference.</summary>
-    Protected Function PermisoAprobado() As String
-        Dim wNid As String = PermisoCreado()
-        Dim wForma As capitaniaPermisoSalida = Abre("3", wNid)
-        wForma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
-        wForma.txtref.Text = "4410027781"
+    ''' <summary>What the authority user types: the departure code and the payment reference.</summary>
+    Protected Sub DaCodigoYReferencia(ByVal forma As capitaniaPermisoSalida)
+        forma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
+        forma.txtref.Text = "4410027781"
+    End Sub
+
+    ''' <summary>Has the authority user approve the permit, after giving its departure code and reference.</summary>
+    Protected Sub Aprueba(ByVal nid As String)
+        Dim wForma As capitaniaPermisoSalida = Abre("3", nid)
+        DaCodigoYReferencia(wForma)
         wForma.BarraSuperior1.tlbarBtnAprobar.PerformClick()
         Cierra()
+    End Sub
+
+    ''' <summary>A permit approved by the authority user; its nid.</summary>
+    Protected Function PermisoAprobado() As String
+        Dim wNid As String = PermisoCreado()
+        Aprueba(wNid)
         Return wNid
     End Function
 

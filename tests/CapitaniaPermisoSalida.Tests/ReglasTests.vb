@@ -43,11 +43,7 @@ Public Class ReglasTests
         Assert.True(wForma.BarraSuperior1.tlbarBtnGrabar.Enabled AndAlso Not wForma.BarraSuperior1.tlbarBtnImpresion.Enabled)
         Cierra()
 
-        wForma = Abre("3", wNid)
-        wForma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
-        wForma.txtref.Text = "4410027781"
-        wForma.BarraSuperior1.tlbarBtnAprobar.PerformClick()
-        Cierra()
+        Aprueba(wNid)
 
         wForma = Abre("1", wNid)
         Assert.False(wForma.txtCapitan.Enabled OrElse wForma.txtEdo.Enabled OrElse wForma.btnCarta.Visible OrElse wForma.txtCodigoSalida.Visible)

@@ -137,16 +137,14 @@ Public Class TrabajosTests
         Abre("4", wNid, "Autoasignar")
         Cierra()
         Dim wForma As capitaniaPermisoSalida = Abre("3", wNid)
-        wForma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
-        wForma.txtref.Text = "4410027781"
+        DaCodigoYReferencia(wForma)
         wForma.BarraSuperior1.tlbarBtnAprobar.PerformClick()
         Assert.Equal("El documento esta siendo operado por otro usuario", Mensajes.Single())
         Assert.Equal("En Elaboración", wForma.txtEstado.Text)
         Cierra()
 
         wForma = Abre("4", wNid)
-        wForma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
-        wForma.txtref.Text = "4410027781"
+        DaCodigoYReferencia(wForma)
         wForma.BarraSuperior1.tlbarBtnAprobar.PerformClick()
         Assert.Equal("Aprobado", wForma.txtEstado.Text)
         Dim wFirma As ClsRelacionFirmaExpediente = wForma.gobjEJBDocumento.relacionFirmaExpediente.Single()
@@ -159,8 +157,7 @@ Public Class TrabajosTests
     <Fact>
     Public Sub Rechazar_EnElaboracionMuestraRechazado()
         Dim wForma As capitaniaPermisoSalida = Abre("3", PermisoCreado())
-        wForma.txtCodigoSalida.Text = "PS-ZLO-2026-0451"
-        wForma.txtref.Text = "4410027781"
+        DaCodigoYReferencia(wForma)
         wForma.BarraSuperior1.tlbarBtnRechazar.PerformClick()
         Assert.Equal("Rechazado", wForma.txtEstado.Text)
         Assert.False(wForma.BarraSuperior1.tlbarBtnGrabar.Enabled)
