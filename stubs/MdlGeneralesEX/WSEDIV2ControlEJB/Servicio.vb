@@ -24,10 +24,12 @@ Namespace MdlGeneralesEX.WSEDIV2ControlEJB
 
 #Region " Operaciones del cliente "
 
-        ''' <summary>The stored document; refuses a cipher that is not the nid's, or an unknown nid.</summary>
+        ''' <summary>The stored document, remembered as handed out for editing; refuses a cipher that is not the nid's, or an unknown nid.</summary>
         Public Function DocumentoConsulta(ByVal nid As Integer, ByVal usuario As ClsValidaUsuario, ByVal cifrado As ClsCifrado) As ClsDocumento
             validaCifrado(Datos.ControlMensajes.CifradoDocumentoPlaneacion, nid, cifrado)
-            Return entrega(buscaRegistro(CStr(nid)), usuario.nidempresa)
+            Dim wDocumento As ClsDocumento = entrega(buscaRegistro(CStr(nid)), usuario.nidempresa)
+            entregados(wDocumento.nid) = wDocumento
+            Return wDocumento
         End Function
 
         ''' <summary>"I" stores and "U" replaces the departure detail of the document it names.</summary>
@@ -219,7 +221,7 @@ Namespace MdlGeneralesEX.WSEDIV2ControlEJB
             Return wRegistro
         End Function
 
-        ''' <summary>A copy of the stored document for a user of the company, remembered as handed out.</summary>
+        ''' <summary>A copy of the stored document for a user of the company.</summary>
         Private Function entrega(ByVal registro As RegistroDocumento, ByVal nidempresa As String) As ClsDocumento
             Dim wDocumento As ClsDocumento = Copia(registro.Documento)
             wDocumento.nidAutoasignadoActual = asignado(registro, nidempresa)
@@ -227,7 +229,6 @@ Namespace MdlGeneralesEX.WSEDIV2ControlEJB
             If wDocumento.cappermisosalida IsNot Nothing AndAlso existe(wDocumento.cappermisosalida(0).cartanoadeudo) Then
                 wDocumento.cappermisosalida(0).codigoCarta = buscaRegistro(wDocumento.cappermisosalida(0).cartanoadeudo).Documento.codigo_de_documento
             End If
-            entregados(wDocumento.nid) = wDocumento
             Return wDocumento
         End Function
 
