@@ -137,6 +137,7 @@ Partial Public Class capitaniaPermisoSalida
         ' Whatever the dialog returns is passed on unchanged. Nothing leaves every field as it
         ' was.
         Dim arribo As ClsAvisoArribo = dialog.ShowDialog()
+        dialog.Dispose()
 
         cargaAvisoArribo(arribo)
     End Sub

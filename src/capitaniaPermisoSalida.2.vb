@@ -230,12 +230,11 @@ Partial Public Class capitaniaPermisoSalida
     ''' attached files go, since the new permit needs its own.
     ''' </summary>
     Sub Nuevo(Optional ByVal blnLimpiar As Boolean = True)
-        ' The current document is replaced before the permission check, so a refused user is left
-        ' with an empty document object.
-        gobjEJBDocumento = New ClsDocumento
         Dim blnin As Boolean = True
 
         If validaPermisoDeCreacion(mdlGenerales.enumTipoDocumento.permisoSalida) Then
+            ' Replaced only once creation is allowed, so a refused user keeps the open document.
+            gobjEJBDocumento = New ClsDocumento
             ' Stamping the user's company makes the ownership check in
             ' habilitarDeshabilitarCaptura pass for the creator.
             gobjEJBDocumento.nidempresa = PAR_ValidaUsuario.nidempresa

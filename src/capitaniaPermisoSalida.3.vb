@@ -83,8 +83,8 @@ Partial Public Class capitaniaPermisoSalida
 
     ''' <summary>
     ''' Shows the approval letter in landscape. It reads the same controls as the permit and does
-    ''' not reload the document. Its own catch keeps any failure here away from the permit form that
-    ''' is already open.
+    ''' not reload the document. Its own catch shows any failure here in a message and keeps it away
+    ''' from the permit form that is already open.
     ''' </summary>
     Private Sub imprimiCartaAprobacion()
 
@@ -104,7 +104,7 @@ Partial Public Class capitaniaPermisoSalida
             reportePDS.SetParameterValue("pasajerosTomadosPuerto", txtPasajerosPuerto.Value)
             reportePDS.SetParameterValue("cargaTransito", totalCarga.Value)
             reportePDS.SetParameterValue("pasajerosTransito", totalPasajeros.Value)
-            reportePDS.SetParameterValue("fechaZarpe", txtFechaSalida.Value)
+            reportePDS.SetParameterValue("fechaZarpe", cmbFechaZarpe.Value)
             reportePDS.SetParameterValue("naviera", gobjEJBDocumento.empresa_Solicitante.razon_Social.ToString())
             ' Uses the creation time of the last signature relation as the captain's signature
             ' date. See obtieneDeFechaFirmaCapitan for the fallback.
@@ -117,7 +117,7 @@ Partial Public Class capitaniaPermisoSalida
             reportePDS.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
             pForma.Show()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message.ToString)
         End Try
 
 

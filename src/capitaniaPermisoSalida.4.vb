@@ -167,6 +167,7 @@ Partial Public Class capitaniaPermisoSalida
 
                     Catch ex As Exception
                         MsgBox("Error en actualizacion de documento, verifique su conecxión de internet" + vbNewLine + "Código:clDocumento(2)")
+                        Return False
                     End Try
 
                 End If
@@ -175,13 +176,14 @@ Partial Public Class capitaniaPermisoSalida
                 MsgBox("Error en conversion de objetos" + vbNewLine + "Código:clDocumento(2)")
             End Try
 
-            ' This runs even when the service call or file storage failed and only showed a
-            ' message. The form is then reloaded from the server by nid, so unsent edits on screen
-            ' are replaced by the stored document.
+            ' A service call or file storage that threw has already returned False above, keeping
+            ' the edits on screen. Otherwise the form is reloaded from the server by nid, so it
+            ' shows the stored document, and the reply "True" or "False" is the result.
             habilitarDeshabilitarCaptura()
             obtenerDocumento(gobjEJBDocumento.nid)
 
-            Return wresultadoHabDoc
+            Boolean.TryParse(wresultadoHabDoc, wresultadoACTD)
+            Return wresultadoACTD
 
         Catch ex As Exception
             ' Any exception that escapes the inner handlers returns False without a message to the
@@ -198,7 +200,7 @@ Partial Public Class capitaniaPermisoSalida
     Private Function validaExistenciaDeDocumento() As Boolean
         Dim wresultadoVED As Boolean = True
 
-        If gobjEJBDocumento.nid <> "" And (gobjEJBDocumento.nid = "") Then
+        If gobjEJBDocumento.nid = "" Then
             wresultadoVED = False
         End If
 

@@ -19,6 +19,14 @@ Public Class TrabajosTests
 
         Abre("3")
         Assert.Contains("El Documento no debe ser creado por miembros de API", Mensajes)
+        Cierra()
+
+        wForma = Abre("3", PermisoCreado())
+        wForma.BarraSuperior1.tlbarBtnCopiar.PerformClick()
+        Assert.Equal("El Documento no debe ser creado por miembros de API", Mensajes.Single())
+        DaCodigoYReferencia(wForma)
+        wForma.BarraSuperior1.tlbarBtnAprobar.PerformClick()
+        Assert.Equal("Aprobado", wForma.txtEstado.Text)
     End Sub
 
     <Fact>
@@ -179,6 +187,7 @@ Public Class TrabajosTests
         Dim wCarta As ReportDocument = wReportes.OfType(Of permisoAprobado).Single()
         Assert.Equal(CrystalDecisions.Shared.PaperOrientation.Landscape, wCarta.PrintOptions.PaperOrientation)
         Assert.Equal(wForma.obtieneDeFechaFirmaCapitan(), wValor(wCarta, "fechaFirmaCap"))
+        Assert.Equal(New Date(2026, 12, 18, 14, 0, 0), wValor(wCarta, "fechaZarpe"))
         Assert.Equal("PS-ZLO-2026-0451", wValor(wCarta, "codigoPermisoSalida"))
     End Sub
 
