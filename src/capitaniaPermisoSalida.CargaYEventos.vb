@@ -14,13 +14,11 @@ Partial Public Class capitaniaPermisoSalida
     ''' values.
     ''' </summary>
     Public Sub obtenerDocumento(ByVal nid As Integer)
-        Dim validaUsuario As New WSEDIV2ControlEJB.ClsValidaUsuario()
         Dim Cifrado As New WSEDIV2ControlEJB.ClsCifrado()
         Try
             ' The service receives the id twice: as the plain argument and encrypted inside
             ' Cifrado. Cifrado must be filled before the query call.
             Cifrado.PCifrado = Encriptado(PAR_ControlMensajes.CifradoDocumentoPlaneacion, nid)
-            Dim EJBdocumento As New WSEDIV2ControlEJB.AduanaMultipleDocumento
             ' Company and user ids are copied into PAR_ClsValidaUsuario right before the call, so
             ' the query runs with the current session's ids.
             PAR_ClsValidaUsuario.nidempresa = PAR_ValidaUsuario.nidempresa
@@ -29,8 +27,6 @@ Partial Public Class capitaniaPermisoSalida
             txtCodigo.Text = gobjEJBDocumento.codigo_de_documento
             dtpFechaDeCreacion.Value = gobjEJBDocumento.fechacreacion
 
-            Dim objEstadoDocumento As enumEstadoDeDocumento
-            objEstadoDocumento = gobjEJBDocumento.estado_documento
             txtEstado.Text = gobjEJBDocumento.descripcion_estado_documento
             ' VB's & treats Nothing as an empty string, so a missing surname leaves a doubled or
             ' trailing space instead of failing. A Nothing usuario_Solicitante throws and lands in
@@ -172,7 +168,7 @@ Partial Public Class capitaniaPermisoSalida
             txtCaladoProa.Value = aviso.calado
             ' The destination port is matched by its id through Value, not by its name.
             cmbPuertos.Value = aviso.nidpuertoDestino
-            Dim listaViajes(0) As Viajes
+            Dim listaViajes() As Viajes
             ' The voyage id goes through ToString and ToInt32, so a non-numeric id throws here.
             ' This method has no Try, so the exception reaches the caller.
             listaViajes = WS_WSEDIV2ControlEJB.OperacionObtieneViaje(Convert.ToInt32(aviso.nidviaje.ToString()))
@@ -333,12 +329,12 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Private Sub btnCarta_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCarta.Click
-        Dim listaMostrar As New Collection
-        Dim detalleCartaNoAdeudo As New WSEDIV2ControlEJB.ClsCaptCartanoAdeudo
+        Dim listaMostrar As Collection
+        Dim detalleCartaNoAdeudo As WSEDIV2ControlEJB.ClsCaptCartanoAdeudo
         Dim documentCarta As New WSEDIV2ControlEJB.Documento
         ' The catalogue search returns a 1-based Collection: item 1 is the letter's document nid
         ' and item 2 its code. A Nothing result ends the handler with no message.
-        listaMostrar = busquedaEnCatalogo("mostrarCartaNoAdeudo", "WS", CStr(29), "paraPermisoSalida", "DS_EDICONTROL", "B", "", Nothing, True, Nothing)
+        listaMostrar = busquedaEnCatalogo("mostrarCartaNoAdeudo", "WS", "29", "paraPermisoSalida", "DS_EDICONTROL", "B", "", Nothing, True, Nothing)
 
         If Not listaMostrar Is Nothing Then
             If listaMostrar.Count > 0 Then
@@ -363,7 +359,7 @@ Partial Public Class capitaniaPermisoSalida
         If txtCarta.Text.Trim.Length > 0 Then
             Dim cartaNoAdeudo As New CapitaniaCartaNoAdeudo.documentoCapitaniaNoAdeudo()
             cartaNoAdeudo.MdiParent = mdlGenerales.FPrincipal
-            cartaNoAdeudo.Init(mdlGenerales.enumEstadoDeDocumento.IngresoAlSistema, 29, mdlGenerales.enumRolesUsuario.Capitan, txtNidCarta.Text, Nothing, 0)
+            cartaNoAdeudo.Init(mdlGenerales.enumEstadoDeDocumento.IngresoAlSistema, 29, mdlGenerales.enumRolesUsuario.Capitan, txtNidCarta.Text, Nothing, enumAccionesDeDocumento.Ninguna)
             cartaNoAdeudo.Show()
             ' TopMost is set after Show, keeping the letter above other windows while it is open.
             cartaNoAdeudo.TopMost = True

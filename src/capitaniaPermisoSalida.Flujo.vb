@@ -39,7 +39,7 @@ Partial Public Class capitaniaPermisoSalida
             gTipoDocumento = pTipoDocumento
 
             'VALIDAMOS SI ES UN DOCUMENTO NUEVO
-            If penumEstadoDoc = 100 Then
+            If penumEstadoDoc = enumEstadoDeDocumento.estadoNuevo Then
                 mdlGenerales.habilitaDeshabilitaControles(Me, False)
             ElseIf pObjDocumento = 0 Then
                 obtenerDocumento(pObjDocumento)
@@ -282,7 +282,6 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Sub Aprobar()
-        Dim mensaje As String = ""
         Cursor = Cursors.WaitCursor
 
         ' Each step runs only if the previous one succeeded: complete data, no lock by another
@@ -320,7 +319,7 @@ Partial Public Class capitaniaPermisoSalida
                 MsgBox("El documento esta siendo operado por otro usuario")
             End If
         Else
-            MsgBox("El documento debe estar completo en su información, debe llenar todos los campos" & mensaje)
+            MsgBox("El documento debe estar completo en su información, debe llenar todos los campos")
         End If
         ' The cursor is reset and controls refreshed on every path, including failures.
         Cursor = Cursors.Default
@@ -328,7 +327,6 @@ Partial Public Class capitaniaPermisoSalida
         habilitarDeshabilitarCaptura()
     End Sub
     Private Sub Guardar()
-        Dim Mensaje As String = ""
         If validaDatos() Then
             ' A new document is created. Any later save is an update.
             If gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.estadoNuevo Then
@@ -341,7 +339,7 @@ Partial Public Class capitaniaPermisoSalida
                 Else
                     ' On a failed creation gEstadoDocumentoActual stays estadoNuevo, so the next
                     ' save tries to create again.
-                    gobjEJBDocumento.nidestado_documento = 0
+                    gobjEJBDocumento.nidestado_documento = enumEstadoDeDocumento.Ninguno
                     MsgBox("Problemas al Crear el Documento, Verifique el Numero de Viaje")
                 End If
             ElseIf gEstadoDocumentoActual = mdlGenerales.enumEstadoDeDocumento.estadoEnElaboracion Or _
@@ -361,7 +359,7 @@ Partial Public Class capitaniaPermisoSalida
             obtenerDocumento(gobjEJBDocumento.nid)
             habilitaBotonesPorEstado(gEstadoDocumentoActual, pTipoRolDocumento, gTipoDocumento, gobjEJBDocumento)
         Else
-            MsgBox("Debe llenar todos los campos " & Mensaje)
+            MsgBox("Debe llenar todos los campos ")
         End If
         Cursor = Cursors.Default
     End Sub

@@ -57,13 +57,13 @@ Partial Public Class capitaniaPermisoSalida
             prt_Informacion_Documento.SetParameterValue("capitan", txtCapitan.Text.ToUpper)
             prt_Informacion_Documento.SetParameterValue("remolcador", txtRemolcadores.Text)
             ' The name is built as nombre, apellido_Paterno, apellido_Materno, joined by single
-            ' spaces. If any of these members is Nothing, ToString throws and the catch below
+            ' spaces. If any of these members is Nothing, ToUpper throws and the catch below
             ' handles it.
-            usuario_Solicitante = gobjEJBDocumento.usuario_Solicitante.nombre.ToString.ToUpper() + " " + gobjEJBDocumento.usuario_Solicitante.apellido_Paterno.ToString.ToUpper + " " + gobjEJBDocumento.usuario_Solicitante.apellido_Materno.ToString.ToUpper
+            usuario_Solicitante = gobjEJBDocumento.usuario_Solicitante.nombre.ToUpper() + " " + gobjEJBDocumento.usuario_Solicitante.apellido_Paterno.ToUpper + " " + gobjEJBDocumento.usuario_Solicitante.apellido_Materno.ToUpper
 
             prt_Informacion_Documento.SetParameterValue("usuarioSolicitante", usuario_Solicitante)
             prt_Informacion_Documento.SetParameterValue("expedienteFirma", firmaReportes())
-            prt_Informacion_Documento.SetParameterValue("empresaSolicitante", gobjEJBDocumento.empresa_Solicitante.razon_Social.ToString.ToUpper)
+            prt_Informacion_Documento.SetParameterValue("empresaSolicitante", gobjEJBDocumento.empresa_Solicitante.razon_Social.ToUpper)
 
             forma.CrystalReportViewer1.ReportSource = prt_Informacion_Documento
             forma.Show()
@@ -74,7 +74,7 @@ Partial Public Class capitaniaPermisoSalida
 
 
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -105,7 +105,7 @@ Partial Public Class capitaniaPermisoSalida
             reportePDS.SetParameterValue("cargaTransito", totalCarga.Value)
             reportePDS.SetParameterValue("pasajerosTransito", totalPasajeros.Value)
             reportePDS.SetParameterValue("fechaZarpe", cmbFechaZarpe.Value)
-            reportePDS.SetParameterValue("naviera", gobjEJBDocumento.empresa_Solicitante.razon_Social.ToString())
+            reportePDS.SetParameterValue("naviera", gobjEJBDocumento.empresa_Solicitante.razon_Social)
             ' Uses the creation time of the last signature relation as the captain's signature
             ' date. See obtieneDeFechaFirmaCapitan for the fallback.
             reportePDS.SetParameterValue("fechaFirmaCap", obtieneDeFechaFirmaCapitan())
@@ -117,7 +117,7 @@ Partial Public Class capitaniaPermisoSalida
             reportePDS.PrintOptions.PaperOrientation = CrystalDecisions.Shared.PaperOrientation.Landscape
             pForma.Show()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -146,7 +146,7 @@ Partial Public Class capitaniaPermisoSalida
 
         End Try
 
-        Return Convert.ToDateTime(obtieneDeFechaFirmaCapitan)
+        Return obtieneDeFechaFirmaCapitan
     End Function
     ''' <summary>
     ''' Runs in this order: field validation, then the document update, then the rejection. If

@@ -23,10 +23,6 @@ Partial Public Class capitaniaPermisoSalida
     ''' </summary>
     Private Function actualizacionDeDocumento() As Boolean Implements MFB.actualizacionDeDocumento
         Dim wresultadoACTD As Boolean = False
-        Dim whrParaCorreo As String
-        Dim wListaDeCorreos As String = ""
-
-        whrParaCorreo = ""
 
         Try
             ' The current user is recorded as assignee only when there was none and Autoasignar
@@ -36,8 +32,8 @@ Partial Public Class capitaniaPermisoSalida
                     gobjEJBDocumento.nidAutoasignadoActual = Mod_mediport.PAR_ValidaUsuario.nidusuario
                 End If
             End If
-            ' Update always stamps this literal type, while creation takes gTipoDocumento.
-            gobjEJBDocumento.tipodocumento = CStr(31)
+            ' Update always stamps the permit's type, while creation takes gTipoDocumento.
+            gobjEJBDocumento.tipodocumento = enumTipoDocumento.permisoSalida
             If (gobjEJBDocumento Is Nothing) Then
                 gobjEJBDocumento.nidempresa = Mod_mediport.PAR_ValidaUsuario.nidempresa
                 gobjEJBDocumento.nidusuario = Mod_mediport.PAR_ValidaUsuario.nidusuario
@@ -217,9 +213,6 @@ Partial Public Class capitaniaPermisoSalida
 
 
         Dim i As Integer
-        Dim wListaDeCorreos As String = ""
-        Dim wFila As Integer = 0
-        Dim wColumna As Integer = 0
 
         Try
             gobjEJBDocumento.tipodocumento = gTipoDocumento
@@ -323,7 +316,7 @@ Partial Public Class capitaniaPermisoSalida
                 wClsValidaUsuario.nidusuario = Mod_mediport.PAR_ValidaUsuario.nidusuario
                 wClsValidaUsuario.nidempresa = Mod_mediport.PAR_ValidaUsuario.nidempresa
 
-                wCambioDeidDoc = gobjEJBDocumento.nid.ToString
+                wCambioDeidDoc = gobjEJBDocumento.nid
                 wClsCifrado.PCifrado = Encriptado(PAR_ControlMensajes.CifradoDocumento, wCambioDeidDoc)
 
 
