@@ -41,7 +41,7 @@ Partial Public Class capitaniaPermisoSalida
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents UltraTextEditor1 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents txtRfcFacturacion As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel44 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents txtFac As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents UltraLabel50 As Infragistics.Win.Misc.UltraLabel

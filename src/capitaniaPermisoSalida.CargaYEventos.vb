@@ -50,7 +50,7 @@ Partial Public Class capitaniaPermisoSalida
             ' Value.
             cmbPuertos.Text = gobjEJBDocumento.cappermisosalida(0).puertodestino
             txtNumTripulantes.Value = gobjEJBDocumento.cappermisosalida(0).numtripulantes
-            cmbFechaZarpe.Value = gobjEJBDocumento.cappermisosalida(0).fechazarpe
+            dtpFechaZarpe.Value = gobjEJBDocumento.cappermisosalida(0).fechazarpe
             cmbMuelles.Text = gobjEJBDocumento.cappermisosalida(0).muelle
             txtNota.Text = gobjEJBDocumento.cappermisosalida(0).notadocumento
             txtPasajerosPuerto.Value = gobjEJBDocumento.cappermisosalida(0).pasajerostomadosenpuerto
@@ -65,7 +65,7 @@ Partial Public Class capitaniaPermisoSalida
             txtDireccionFac.Text = gobjEJBDocumento.cappermisosalida(0).direccionfacturar
             txtRfc.Text = gobjEJBDocumento.cappermisosalida(0).rfc
             txtBandera.Value = gobjEJBDocumento.cappermisosalida(0).bandera
-            txtRemolcadores.Value = gobjEJBDocumento.cappermisosalida(0).nidremolcador
+            cmbRemolcadores.Value = gobjEJBDocumento.cappermisosalida(0).nidremolcador
             txtCodigoSalida.Text = gobjEJBDocumento.cappermisosalida(0).codigoPermisoSalida
             totalPasajeros.Text = gobjEJBDocumento.cappermisosalida(0).totalpasajeros
             totalCarga.Text = gobjEJBDocumento.cappermisosalida(0).totaltoneladascarga
@@ -73,7 +73,7 @@ Partial Public Class capitaniaPermisoSalida
             '/////////datos de facturacion//////////
 
             txtFac.Text = gobjEJBDocumento.captpermisoentrada(0).facturarNombre
-            UltraTextEditor1.Text = gobjEJBDocumento.captpermisoentrada(0).rfc
+            txtRfcFacturacion.Text = gobjEJBDocumento.captpermisoentrada(0).rfc
             txtDomicilio.Text = gobjEJBDocumento.captpermisoentrada(0).domicilio
             txtColonia.Text = gobjEJBDocumento.captpermisoentrada(0).colonia
             txtCp.Text = gobjEJBDocumento.captpermisoentrada(0).cp
@@ -100,7 +100,7 @@ Partial Public Class capitaniaPermisoSalida
         mostrarIncidencias(gobjEJBDocumento)
     End Sub
 
-    Private Sub documentoAduanaMultTraspaleo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub capitaniaPermisoSalida_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The parent's query is refreshed on close only when a parent was given.
         If Not objParent Is Nothing Then
             objParent.ejecutarConsulta()
@@ -129,7 +129,7 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Private Sub buscaPatente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buscaPatente.Click
-        Dim dialog As New Dialog1()
+        Dim dialog As New DialogoAvisosDeArribo()
         ' Whatever the dialog returns is passed on unchanged. Nothing leaves every field as it
         ' was.
         Dim arribo As ClsAvisoArribo = dialog.ShowDialog()
@@ -139,7 +139,7 @@ Partial Public Class capitaniaPermisoSalida
     End Sub
 
     Public Sub cargaViaje(ByVal nidViaje As Integer)
-        Dim dialog As New Dialog1()
+        Dim dialog As New DialogoAvisosDeArribo()
         dialog.cargaDataSets()
         ' The dialog's datasets are loaded before the lookup, on a dialog instance that is never
         ' shown.
@@ -161,7 +161,7 @@ Partial Public Class capitaniaPermisoSalida
             txtTRB.Text = aviso.trb
             txtTRN.Text = aviso.trn
             txtEslora.Value = aviso.eslora
-            cmbFechaZarpe.Value = aviso.fechaEtf
+            dtpFechaZarpe.Value = aviso.fechaEtf
             txtBuque.Text = aviso.nombreBuque
             txtNombreFac.Text = aviso.facturar
             txtCaladoPopa.Value = aviso.calado

@@ -35,9 +35,9 @@ Partial Class capitaniaPermisoSalida
     Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents txtCaladoPopa As Infragistics.Win.UltraWinEditors.UltraNumericEditor
     Friend WithEvents txtCaladoProa As Infragistics.Win.UltraWinEditors.UltraNumericEditor
-    Friend WithEvents txtRemolcadores As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmbRemolcadores As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents UltraLabel37 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents BindingSource1 As System.Windows.Forms.BindingSource
+    Friend WithEvents BSRemolcadores As System.Windows.Forms.BindingSource
     Friend WithEvents txtCodigoSalida As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents lbCodigo As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl

@@ -26,7 +26,7 @@ Partial Class capitaniaPermisoSalida
     Friend WithEvents grpDetalle As Infragistics.Win.Misc.UltraGroupBox
     Friend WithEvents txtCarta As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents txtCapitan As Infragistics.Win.UltraWinEditors.UltraTextEditor
-    Friend WithEvents cmbFechaZarpe As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents dtpFechaZarpe As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
     Friend WithEvents cmbMuelles As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents cmbPuertos As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents txtBandera As Infragistics.Win.UltraWinEditors.UltraTextEditor

@@ -39,7 +39,7 @@ Partial Public Class capitaniaPermisoSalida
             prt_Informacion_Documento.SetParameterValue("pTransito", totalPasajeros.Value)
             prt_Informacion_Documento.SetParameterValue("cargaTransito", totalCarga.Value)
             prt_Informacion_Documento.SetParameterValue("notas", txtNota.Text)
-            prt_Informacion_Documento.SetParameterValue("fechaZarpe", Format(cmbFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss"))
+            prt_Informacion_Documento.SetParameterValue("fechaZarpe", Format(dtpFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss"))
             prt_Informacion_Documento.SetParameterValue("muelle", cmbMuelles.Text)
             prt_Informacion_Documento.SetParameterValue("matricula", txtMatricula.Text)
             prt_Informacion_Documento.SetParameterValue("caladoProa", txtCaladoProa.Value)
@@ -55,7 +55,7 @@ Partial Public Class capitaniaPermisoSalida
             prt_Informacion_Documento.SetParameterValue("rfcFacturar", txtRfc.Text.ToUpper)
             prt_Informacion_Documento.SetParameterValue("nombreBuque", txtBuque.Text.ToUpper)
             prt_Informacion_Documento.SetParameterValue("capitan", txtCapitan.Text.ToUpper)
-            prt_Informacion_Documento.SetParameterValue("remolcador", txtRemolcadores.Text)
+            prt_Informacion_Documento.SetParameterValue("remolcador", cmbRemolcadores.Text)
             ' The name is built as nombre, apellido_Paterno, apellido_Materno, joined by single
             ' spaces. If any of these members is Nothing, ToUpper throws and the catch below
             ' handles it.
@@ -104,7 +104,7 @@ Partial Public Class capitaniaPermisoSalida
             reportePDS.SetParameterValue("pasajerosTomadosPuerto", txtPasajerosPuerto.Value)
             reportePDS.SetParameterValue("cargaTransito", totalCarga.Value)
             reportePDS.SetParameterValue("pasajerosTransito", totalPasajeros.Value)
-            reportePDS.SetParameterValue("fechaZarpe", cmbFechaZarpe.Value)
+            reportePDS.SetParameterValue("fechaZarpe", dtpFechaZarpe.Value)
             reportePDS.SetParameterValue("naviera", gobjEJBDocumento.empresa_Solicitante.razon_Social)
             ' Uses the creation time of the last signature relation as the captain's signature
             ' date. See obtieneDeFechaFirmaCapitan for the fallback.
@@ -289,8 +289,8 @@ Partial Public Class capitaniaPermisoSalida
         End If
 
         ' For the sailing date, emptiness is judged by Value's string form, not by Text.
-        If (cmbFechaZarpe.Value.ToString = "") Then
-            errorProviderForm.SetError(cmbFechaZarpe, "Verifique este campo")
+        If (dtpFechaZarpe.Value.ToString = "") Then
+            errorProviderForm.SetError(dtpFechaZarpe, "Verifique este campo")
             ValidaCampos = 1
         End If
 
@@ -386,8 +386,8 @@ Partial Public Class capitaniaPermisoSalida
             ValidaCampos = 1
         End If
 
-        If UltraTextEditor1.Text.Trim.Length = 0 Then
-            errorProviderForm.SetError(UltraTextEditor1, "Verifique este campo")
+        If txtRfcFacturacion.Text.Trim.Length = 0 Then
+            errorProviderForm.SetError(txtRfcFacturacion, "Verifique este campo")
             ValidaCampos = 1
         End If
 

@@ -77,9 +77,9 @@ Partial Public Class capitaniaPermisoSalida
 
             ' The departure time is sent as text on a 24-hour clock, so 3:05 PM becomes
             ' "15:05:00". The same pattern is used for the creation date and in the create path.
-            gobjEJBDocumento.cappermisosalida(0).fechazarpe = Format(cmbFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss")
+            gobjEJBDocumento.cappermisosalida(0).fechazarpe = Format(dtpFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss")
             gobjEJBDocumento.cappermisosalida(0).muelle = cmbMuelles.Text
-            gobjEJBDocumento.cappermisosalida(0).nidremolcador = txtRemolcadores.Value
+            gobjEJBDocumento.cappermisosalida(0).nidremolcador = cmbRemolcadores.Value
             gobjEJBDocumento.cappermisosalida(0).cartanoadeudo = txtNidCarta.Text
 
             ' Blank or whitespace-only entries are sent as an empty string. Non-blank entries are
@@ -113,7 +113,7 @@ Partial Public Class capitaniaPermisoSalida
             ' assumes that array already has an element at index 0, because nothing in this method
             ' allocates it.
             gobjEJBDocumento.captpermisoentrada(0).facturarNombre = txtFac.Text
-            gobjEJBDocumento.captpermisoentrada(0).rfc = UltraTextEditor1.Text
+            gobjEJBDocumento.captpermisoentrada(0).rfc = txtRfcFacturacion.Text
             gobjEJBDocumento.captpermisoentrada(0).domicilio = txtDomicilio.Text
             gobjEJBDocumento.captpermisoentrada(0).colonia = txtColonia.Text
             gobjEJBDocumento.captpermisoentrada(0).cp = txtCp.Text
@@ -255,15 +255,15 @@ Partial Public Class capitaniaPermisoSalida
                 gobjEJBDocumento.cappermisosalida(0).totaltoneladascarga = totalCarga.Value
                 gobjEJBDocumento.cappermisosalida(0).notadocumento = txtNota.Value
 
-                gobjEJBDocumento.cappermisosalida(0).fechazarpe = Format(cmbFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss")
+                gobjEJBDocumento.cappermisosalida(0).fechazarpe = Format(dtpFechaZarpe.Value, "yyyy-MM-dd HH:mm:ss")
                 gobjEJBDocumento.cappermisosalida(0).muelle = cmbMuelles.Text
                 gobjEJBDocumento.cappermisosalida(0).cartanoadeudo = txtNidCarta.Text
-                gobjEJBDocumento.cappermisosalida(0).nidremolcador = txtRemolcadores.Value
+                gobjEJBDocumento.cappermisosalida(0).nidremolcador = cmbRemolcadores.Value
 
                 ' As in the update path, captpermisoentrada(0) must already exist. The ReDim above
                 ' allocates only cappermisosalida.
                 gobjEJBDocumento.captpermisoentrada(0).facturarNombre = txtFac.Text
-                gobjEJBDocumento.captpermisoentrada(0).rfc = UltraTextEditor1.Text
+                gobjEJBDocumento.captpermisoentrada(0).rfc = txtRfcFacturacion.Text
                 gobjEJBDocumento.captpermisoentrada(0).domicilio = txtDomicilio.Text
                 gobjEJBDocumento.captpermisoentrada(0).colonia = txtColonia.Text
                 gobjEJBDocumento.captpermisoentrada(0).cp = txtCp.Text
@@ -383,9 +383,9 @@ Partial Public Class capitaniaPermisoSalida
         DS_Auxiliar1.ReadXml(Application.StartupPath + "\catalogos\EMP_REMOLCADORES.xml")
         ' ResetBindings(False) tells bound controls the rows changed but the schema did not, so
         ' DataBind picks up the new rows.
-        BindingSource1.ResetBindings(False)
-        Me.txtRemolcadores.DataMember = "EMP_REMOLCADORES"
-        txtRemolcadores.DataBind()
+        BSRemolcadores.ResetBindings(False)
+        Me.cmbRemolcadores.DataMember = "EMP_REMOLCADORES"
+        cmbRemolcadores.DataBind()
 
     End Sub
 

@@ -195,7 +195,7 @@ Partial Class capitaniaPermisoSalida
         Me.grpDetalle = New Infragistics.Win.Misc.UltraGroupBox
         Me.txtCodigoSalida = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.lbCodigo = New Infragistics.Win.Misc.UltraLabel
-        Me.txtRemolcadores = New Infragistics.Win.UltraWinGrid.UltraCombo
+        Me.cmbRemolcadores = New Infragistics.Win.UltraWinGrid.UltraCombo
         Me.DS_Auxiliar1 = New DS_Auxiliar
         Me.txtCaladoPopa = New Infragistics.Win.UltraWinEditors.UltraNumericEditor
         Me.txtCaladoProa = New Infragistics.Win.UltraWinEditors.UltraNumericEditor
@@ -211,7 +211,7 @@ Partial Class capitaniaPermisoSalida
         Me.totalPasajeros = New Infragistics.Win.UltraWinEditors.UltraNumericEditor
         Me.UltraLabel34 = New Infragistics.Win.Misc.UltraLabel
         Me.txtCapitan = New Infragistics.Win.UltraWinEditors.UltraTextEditor
-        Me.cmbFechaZarpe = New Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+        Me.dtpFechaZarpe = New Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
         Me.cmbMuelles = New Infragistics.Win.UltraWinGrid.UltraCombo
         Me.UltraGroupBox1 = New Infragistics.Win.Misc.UltraGroupBox
         Me.UltraLabel8 = New Infragistics.Win.Misc.UltraLabel
@@ -283,7 +283,7 @@ Partial Class capitaniaPermisoSalida
         Me.UltraLabel39 = New Infragistics.Win.Misc.UltraLabel
         Me.txtDomicilio = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel40 = New Infragistics.Win.Misc.UltraLabel
-        Me.UltraTextEditor1 = New Infragistics.Win.UltraWinEditors.UltraTextEditor
+        Me.txtRfcFacturacion = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel44 = New Infragistics.Win.Misc.UltraLabel
         Me.txtFac = New Infragistics.Win.UltraWinEditors.UltraTextEditor
         Me.UltraLabel50 = New Infragistics.Win.Misc.UltraLabel
@@ -314,7 +314,7 @@ Partial Class capitaniaPermisoSalida
         Me.BSMuelles = New System.Windows.Forms.BindingSource(Me.components)
         Me.PUERTOSBindingSource2 = New System.Windows.Forms.BindingSource(Me.components)
         Me.PUERTOSBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.BindingSource1 = New System.Windows.Forms.BindingSource(Me.components)
+        Me.BSRemolcadores = New System.Windows.Forms.BindingSource(Me.components)
         Me.UltraFlowLayoutManager1 = New Infragistics.Win.Misc.UltraFlowLayoutManager(Me.components)
         Me.UltraGauge1 = New Infragistics.Win.UltraWinGauge.UltraGauge
         Me.UltraToolTipManager1 = New Infragistics.Win.UltraWinToolTip.UltraToolTipManager(Me.components)
@@ -325,7 +325,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.grpDetalle, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.grpDetalle.SuspendLayout()
         CType(Me.txtCodigoSalida, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.txtRemolcadores, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.cmbRemolcadores, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DS_Auxiliar1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtCaladoPopa, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtCaladoProa, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -335,7 +335,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.totalCarga, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.totalPasajeros, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtCapitan, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.cmbFechaZarpe, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dtpFechaZarpe, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.cmbMuelles, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UltraGroupBox1.SuspendLayout()
@@ -370,7 +370,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.txtCp, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtColonia, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtDomicilio, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.UltraTextEditor1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtRfcFacturacion, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtFac, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtNidCarta, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtCarta, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -391,7 +391,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.BSMuelles, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PUERTOSBindingSource2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PUERTOSBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.BindingSource1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BSRemolcadores, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraFlowLayoutManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.UltraGroupBox5, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UltraGroupBox5.SuspendLayout()
@@ -418,7 +418,7 @@ Partial Class capitaniaPermisoSalida
         Me.grpDetalle.Appearance = Appearance1
         Me.grpDetalle.Controls.Add(Me.txtCodigoSalida)
         Me.grpDetalle.Controls.Add(Me.lbCodigo)
-        Me.grpDetalle.Controls.Add(Me.txtRemolcadores)
+        Me.grpDetalle.Controls.Add(Me.cmbRemolcadores)
         Me.grpDetalle.Controls.Add(Me.txtCaladoPopa)
         Me.grpDetalle.Controls.Add(Me.txtCaladoProa)
         Me.grpDetalle.Controls.Add(Me.UltraLabel36)
@@ -428,7 +428,7 @@ Partial Class capitaniaPermisoSalida
         Me.grpDetalle.Controls.Add(Me.UltraLabel32)
         Me.grpDetalle.Controls.Add(Me.UltraGroupBox2)
         Me.grpDetalle.Controls.Add(Me.txtCapitan)
-        Me.grpDetalle.Controls.Add(Me.cmbFechaZarpe)
+        Me.grpDetalle.Controls.Add(Me.dtpFechaZarpe)
         Me.grpDetalle.Controls.Add(Me.cmbMuelles)
         Me.grpDetalle.Controls.Add(Me.UltraGroupBox1)
         Me.grpDetalle.Controls.Add(Me.cmbPuertos)
@@ -502,14 +502,14 @@ Partial Class capitaniaPermisoSalida
         Me.lbCodigo.TabIndex = 224
         Me.lbCodigo.Text = "Codigo"
         '
-        'txtRemolcadores
+        'cmbRemolcadores
         '
-        Me.txtRemolcadores.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
-        Me.txtRemolcadores.DataMember = "EMP_REMOLCADORES"
-        Me.txtRemolcadores.DataSource = Me.DS_Auxiliar1
+        Me.cmbRemolcadores.CharacterCasing = System.Windows.Forms.CharacterCasing.Normal
+        Me.cmbRemolcadores.DataMember = "EMP_REMOLCADORES"
+        Me.cmbRemolcadores.DataSource = Me.DS_Auxiliar1
         Appearance96.BackColor = System.Drawing.SystemColors.Window
         Appearance96.BorderColor = System.Drawing.SystemColors.InactiveCaption
-        Me.txtRemolcadores.DisplayLayout.Appearance = Appearance96
+        Me.cmbRemolcadores.DisplayLayout.Appearance = Appearance96
         UltraGridColumn1.Header.VisiblePosition = 0
         UltraGridColumn1.Hidden = True
         UltraGridColumn2.Header.VisiblePosition = 1
@@ -517,66 +517,66 @@ Partial Class capitaniaPermisoSalida
         UltraGridColumn3.Header.VisiblePosition = 2
         UltraGridColumn3.Hidden = True
         UltraGridBand1.Columns.AddRange(New Object() {UltraGridColumn1, UltraGridColumn2, UltraGridColumn3})
-        Me.txtRemolcadores.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
-        Me.txtRemolcadores.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
-        Me.txtRemolcadores.DisplayLayout.CaptionVisible = Infragistics.Win.DefaultableBoolean.[False]
+        Me.cmbRemolcadores.DisplayLayout.BandsSerializer.Add(UltraGridBand1)
+        Me.cmbRemolcadores.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.cmbRemolcadores.DisplayLayout.CaptionVisible = Infragistics.Win.DefaultableBoolean.[False]
         Appearance107.BackColor = System.Drawing.SystemColors.ActiveBorder
         Appearance107.BackColor2 = System.Drawing.SystemColors.ControlDark
         Appearance107.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Appearance107.BorderColor = System.Drawing.SystemColors.Window
-        Me.txtRemolcadores.DisplayLayout.GroupByBox.Appearance = Appearance107
+        Me.cmbRemolcadores.DisplayLayout.GroupByBox.Appearance = Appearance107
         Appearance118.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.txtRemolcadores.DisplayLayout.GroupByBox.BandLabelAppearance = Appearance118
-        Me.txtRemolcadores.DisplayLayout.GroupByBox.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
+        Me.cmbRemolcadores.DisplayLayout.GroupByBox.BandLabelAppearance = Appearance118
+        Me.cmbRemolcadores.DisplayLayout.GroupByBox.BorderStyle = Infragistics.Win.UIElementBorderStyle.Solid
         Appearance129.BackColor = System.Drawing.SystemColors.ControlLightLight
         Appearance129.BackColor2 = System.Drawing.SystemColors.Control
         Appearance129.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
         Appearance129.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.txtRemolcadores.DisplayLayout.GroupByBox.PromptAppearance = Appearance129
-        Me.txtRemolcadores.DisplayLayout.MaxColScrollRegions = 1
-        Me.txtRemolcadores.DisplayLayout.MaxRowScrollRegions = 1
+        Me.cmbRemolcadores.DisplayLayout.GroupByBox.PromptAppearance = Appearance129
+        Me.cmbRemolcadores.DisplayLayout.MaxColScrollRegions = 1
+        Me.cmbRemolcadores.DisplayLayout.MaxRowScrollRegions = 1
         Appearance140.BackColor = System.Drawing.SystemColors.Window
         Appearance140.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.txtRemolcadores.DisplayLayout.Override.ActiveCellAppearance = Appearance140
+        Me.cmbRemolcadores.DisplayLayout.Override.ActiveCellAppearance = Appearance140
         Appearance2.BackColor = System.Drawing.SystemColors.Highlight
         Appearance2.ForeColor = System.Drawing.SystemColors.HighlightText
-        Me.txtRemolcadores.DisplayLayout.Override.ActiveRowAppearance = Appearance2
-        Me.txtRemolcadores.DisplayLayout.Override.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Dotted
-        Me.txtRemolcadores.DisplayLayout.Override.BorderStyleRow = Infragistics.Win.UIElementBorderStyle.Dotted
+        Me.cmbRemolcadores.DisplayLayout.Override.ActiveRowAppearance = Appearance2
+        Me.cmbRemolcadores.DisplayLayout.Override.BorderStyleCell = Infragistics.Win.UIElementBorderStyle.Dotted
+        Me.cmbRemolcadores.DisplayLayout.Override.BorderStyleRow = Infragistics.Win.UIElementBorderStyle.Dotted
         Appearance13.BackColor = System.Drawing.SystemColors.Window
-        Me.txtRemolcadores.DisplayLayout.Override.CardAreaAppearance = Appearance13
+        Me.cmbRemolcadores.DisplayLayout.Override.CardAreaAppearance = Appearance13
         Appearance24.BorderColor = System.Drawing.Color.Silver
         Appearance24.TextTrimming = Infragistics.Win.TextTrimming.EllipsisCharacter
-        Me.txtRemolcadores.DisplayLayout.Override.CellAppearance = Appearance24
-        Me.txtRemolcadores.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
-        Me.txtRemolcadores.DisplayLayout.Override.CellPadding = 0
+        Me.cmbRemolcadores.DisplayLayout.Override.CellAppearance = Appearance24
+        Me.cmbRemolcadores.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+        Me.cmbRemolcadores.DisplayLayout.Override.CellPadding = 0
         Appearance35.BackColor = System.Drawing.SystemColors.Control
         Appearance35.BackColor2 = System.Drawing.SystemColors.ControlDark
         Appearance35.BackGradientAlignment = Infragistics.Win.GradientAlignment.Element
         Appearance35.BackGradientStyle = Infragistics.Win.GradientStyle.Horizontal
         Appearance35.BorderColor = System.Drawing.SystemColors.Window
-        Me.txtRemolcadores.DisplayLayout.Override.GroupByRowAppearance = Appearance35
+        Me.cmbRemolcadores.DisplayLayout.Override.GroupByRowAppearance = Appearance35
         Appearance46.TextHAlignAsString = "Left"
-        Me.txtRemolcadores.DisplayLayout.Override.HeaderAppearance = Appearance46
-        Me.txtRemolcadores.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
-        Me.txtRemolcadores.DisplayLayout.Override.HeaderStyle = Infragistics.Win.HeaderStyle.WindowsXPCommand
+        Me.cmbRemolcadores.DisplayLayout.Override.HeaderAppearance = Appearance46
+        Me.cmbRemolcadores.DisplayLayout.Override.HeaderClickAction = Infragistics.Win.UltraWinGrid.HeaderClickAction.SortMulti
+        Me.cmbRemolcadores.DisplayLayout.Override.HeaderStyle = Infragistics.Win.HeaderStyle.WindowsXPCommand
         Appearance57.BackColor = System.Drawing.SystemColors.Window
         Appearance57.BorderColor = System.Drawing.Color.Silver
-        Me.txtRemolcadores.DisplayLayout.Override.RowAppearance = Appearance57
-        Me.txtRemolcadores.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
+        Me.cmbRemolcadores.DisplayLayout.Override.RowAppearance = Appearance57
+        Me.cmbRemolcadores.DisplayLayout.Override.RowSelectors = Infragistics.Win.DefaultableBoolean.[False]
         Appearance59.BackColor = System.Drawing.SystemColors.ControlLight
-        Me.txtRemolcadores.DisplayLayout.Override.TemplateAddRowAppearance = Appearance59
-        Me.txtRemolcadores.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
-        Me.txtRemolcadores.DisplayLayout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
-        Me.txtRemolcadores.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.OutlookGroupBy
-        Me.txtRemolcadores.DisplayMember = "NOMBRE"
-        Me.txtRemolcadores.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.[Default]
-        Me.txtRemolcadores.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtRemolcadores.Location = New System.Drawing.Point(69, 88)
-        Me.txtRemolcadores.Name = "txtRemolcadores"
-        Me.txtRemolcadores.Size = New System.Drawing.Size(375, 22)
-        Me.txtRemolcadores.TabIndex = 12
-        Me.txtRemolcadores.ValueMember = "NID"
+        Me.cmbRemolcadores.DisplayLayout.Override.TemplateAddRowAppearance = Appearance59
+        Me.cmbRemolcadores.DisplayLayout.ScrollBounds = Infragistics.Win.UltraWinGrid.ScrollBounds.ScrollToFill
+        Me.cmbRemolcadores.DisplayLayout.ScrollStyle = Infragistics.Win.UltraWinGrid.ScrollStyle.Immediate
+        Me.cmbRemolcadores.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.OutlookGroupBy
+        Me.cmbRemolcadores.DisplayMember = "NOMBRE"
+        Me.cmbRemolcadores.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.[Default]
+        Me.cmbRemolcadores.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmbRemolcadores.Location = New System.Drawing.Point(69, 88)
+        Me.cmbRemolcadores.Name = "cmbRemolcadores"
+        Me.cmbRemolcadores.Size = New System.Drawing.Size(375, 22)
+        Me.cmbRemolcadores.TabIndex = 12
+        Me.cmbRemolcadores.ValueMember = "NID"
         '
         'DS_Auxiliar1
         '
@@ -759,19 +759,19 @@ Partial Class capitaniaPermisoSalida
         Me.txtCapitan.Size = New System.Drawing.Size(192, 21)
         Me.txtCapitan.TabIndex = 7
         '
-        'cmbFechaZarpe
+        'dtpFechaZarpe
         '
         Appearance76.BackColorDisabled = System.Drawing.Color.Beige
-        Me.cmbFechaZarpe.Appearance = Appearance76
-        Me.cmbFechaZarpe.DateTime = New Date(2009, 8, 18, 0, 0, 0, 0)
-        Me.cmbFechaZarpe.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.Office2007
-        Me.cmbFechaZarpe.Location = New System.Drawing.Point(61, 62)
-        Me.cmbFechaZarpe.MaskInput = "{LOC}dd/mm/yyyy hh:mm"
-        Me.cmbFechaZarpe.Name = "cmbFechaZarpe"
-        Me.cmbFechaZarpe.NullText = "Obligatorio"
-        Me.cmbFechaZarpe.Size = New System.Drawing.Size(117, 21)
-        Me.cmbFechaZarpe.TabIndex = 9
-        Me.cmbFechaZarpe.Value = New Date(2009, 8, 18, 0, 0, 0, 0)
+        Me.dtpFechaZarpe.Appearance = Appearance76
+        Me.dtpFechaZarpe.DateTime = New Date(2009, 8, 18, 0, 0, 0, 0)
+        Me.dtpFechaZarpe.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.Office2007
+        Me.dtpFechaZarpe.Location = New System.Drawing.Point(61, 62)
+        Me.dtpFechaZarpe.MaskInput = "{LOC}dd/mm/yyyy hh:mm"
+        Me.dtpFechaZarpe.Name = "dtpFechaZarpe"
+        Me.dtpFechaZarpe.NullText = "Obligatorio"
+        Me.dtpFechaZarpe.Size = New System.Drawing.Size(117, 21)
+        Me.dtpFechaZarpe.TabIndex = 9
+        Me.dtpFechaZarpe.Value = New Date(2009, 8, 18, 0, 0, 0, 0)
         '
         'cmbMuelles
         '
@@ -1560,7 +1560,7 @@ Partial Class capitaniaPermisoSalida
         Me.UltraTabPageControl2.Controls.Add(Me.UltraLabel39)
         Me.UltraTabPageControl2.Controls.Add(Me.txtDomicilio)
         Me.UltraTabPageControl2.Controls.Add(Me.UltraLabel40)
-        Me.UltraTabPageControl2.Controls.Add(Me.UltraTextEditor1)
+        Me.UltraTabPageControl2.Controls.Add(Me.txtRfcFacturacion)
         Me.UltraTabPageControl2.Controls.Add(Me.UltraLabel44)
         Me.UltraTabPageControl2.Controls.Add(Me.txtFac)
         Me.UltraTabPageControl2.Controls.Add(Me.UltraLabel50)
@@ -1902,25 +1902,25 @@ Partial Class capitaniaPermisoSalida
         Me.UltraLabel40.TabIndex = 164
         Me.UltraLabel40.Text = "Domicilio:"
         '
-        'UltraTextEditor1
+        'txtRfcFacturacion
         '
-        Me.UltraTextEditor1.AcceptsReturn = True
+        Me.txtRfcFacturacion.AcceptsReturn = True
         Appearance30.BackColorDisabled = System.Drawing.Color.Beige
         Appearance30.ForeColorDisabled = System.Drawing.Color.Black
-        Me.UltraTextEditor1.Appearance = Appearance30
-        Me.UltraTextEditor1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
-        Me.UltraTextEditor1.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.Office2007
-        Me.UltraTextEditor1.Enabled = False
-        Me.UltraTextEditor1.Location = New System.Drawing.Point(77, 53)
-        Me.UltraTextEditor1.Name = "UltraTextEditor1"
-        Me.UltraTextEditor1.NullText = "Obligatorio"
+        Me.txtRfcFacturacion.Appearance = Appearance30
+        Me.txtRfcFacturacion.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtRfcFacturacion.DisplayStyle = Infragistics.Win.EmbeddableElementDisplayStyle.Office2007
+        Me.txtRfcFacturacion.Enabled = False
+        Me.txtRfcFacturacion.Location = New System.Drawing.Point(77, 53)
+        Me.txtRfcFacturacion.Name = "txtRfcFacturacion"
+        Me.txtRfcFacturacion.NullText = "Obligatorio"
         Appearance31.AlphaLevel = CType(200, Short)
         Appearance31.ForeColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
         Appearance31.ForeColorDisabled = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-        Me.UltraTextEditor1.NullTextAppearance = Appearance31
-        Me.UltraTextEditor1.Size = New System.Drawing.Size(244, 21)
-        Me.UltraTextEditor1.TabIndex = 161
-        Me.UltraTextEditor1.UseOsThemes = Infragistics.Win.DefaultableBoolean.[True]
+        Me.txtRfcFacturacion.NullTextAppearance = Appearance31
+        Me.txtRfcFacturacion.Size = New System.Drawing.Size(244, 21)
+        Me.txtRfcFacturacion.TabIndex = 161
+        Me.txtRfcFacturacion.UseOsThemes = Infragistics.Win.DefaultableBoolean.[True]
         '
         'UltraLabel44
         '
@@ -2226,10 +2226,10 @@ Partial Class capitaniaPermisoSalida
         Me.PUERTOSBindingSource.DataMember = "PUERTOS"
         Me.PUERTOSBindingSource.DataSource = Me.DS_Auxiliar1
         '
-        'BindingSource1
+        'BSRemolcadores
         '
-        Me.BindingSource1.DataMember = "EMP_REMOLCADORES"
-        Me.BindingSource1.DataSource = Me.DS_Auxiliar1
+        Me.BSRemolcadores.DataMember = "EMP_REMOLCADORES"
+        Me.BSRemolcadores.DataSource = Me.DS_Auxiliar1
         '
         'UltraFlowLayoutManager1
         '
@@ -2314,7 +2314,7 @@ Partial Class capitaniaPermisoSalida
         Me.grpDetalle.ResumeLayout(False)
         Me.grpDetalle.PerformLayout()
         CType(Me.txtCodigoSalida, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.txtRemolcadores, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.cmbRemolcadores, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DS_Auxiliar1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtCaladoPopa, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtCaladoProa, System.ComponentModel.ISupportInitialize).EndInit()
@@ -2325,7 +2325,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.totalCarga, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.totalPasajeros, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtCapitan, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.cmbFechaZarpe, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dtpFechaZarpe, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.cmbMuelles, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UltraGroupBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.UltraGroupBox1.ResumeLayout(False)
@@ -2363,7 +2363,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.txtCp, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtColonia, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtDomicilio, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.UltraTextEditor1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtRfcFacturacion, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtFac, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtNidCarta, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtCarta, System.ComponentModel.ISupportInitialize).EndInit()
@@ -2386,7 +2386,7 @@ Partial Class capitaniaPermisoSalida
         CType(Me.BSMuelles, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PUERTOSBindingSource2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PUERTOSBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.BindingSource1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BSRemolcadores, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UltraFlowLayoutManager1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.UltraGroupBox5, System.ComponentModel.ISupportInitialize).EndInit()
         Me.UltraGroupBox5.ResumeLayout(False)

@@ -44,7 +44,7 @@ Public Class TrabajosTests
         Assert.Equal(65000.0, wForma.txtTRB.Value)
         Assert.Equal(38000.0, wForma.txtTRN.Value)
         Assert.Equal(275.3, wForma.txtEslora.Value)
-        Assert.Equal(New Date(2026, 12, 18, 14, 0, 0), wForma.cmbFechaZarpe.Value)
+        Assert.Equal(New Date(2026, 12, 18, 14, 0, 0), wForma.dtpFechaZarpe.Value)
         Assert.Equal("USLGB", wForma.cmbPuertos.Value)
         Assert.Equal("3", wForma.cmbMuelles.Value)
         Assert.Equal("9321483", wForma.txtMatricula.Text)
@@ -67,7 +67,7 @@ Public Class TrabajosTests
         Dim wForma As capitaniaPermisoSalida = Abre("1")
         wForma.BarraSuperior1.tlbarBtnGrabar.PerformClick()
         Assert.Equal("Debe llenar todos los campos ", Mensajes.Single())
-        For Each wCampo As Control In {wForma.txtVID, wForma.txtCapitan, wForma.cmbPuertos, wForma.txtTRB, wForma.txtNota, wForma.txtFac, wForma.UltraTextEditor1, wForma.txtEdo}
+        For Each wCampo As Control In {wForma.txtVID, wForma.txtCapitan, wForma.cmbPuertos, wForma.txtTRB, wForma.txtNota, wForma.txtFac, wForma.txtRfcFacturacion, wForma.txtEdo}
             Assert.Equal("Verifique este campo", wForma.errorProviderForm.GetError(wCampo))
         Next
         Assert.Equal("Se debe agregar almenos un archivo", wForma.errorProviderForm.GetError(wForma.UcArchivos1))
@@ -110,8 +110,8 @@ Public Class TrabajosTests
             Assert.Equal(22, .txtNumTripulantes.Value)
             Assert.Equal("LONG BEACH", .cmbPuertos.Text)
             Assert.Equal("TERMINAL ESPECIALIZADA DE CONTENEDORES I", .cmbMuelles.Text)
-            Assert.Equal("SERVICIOS PORTUARIOS DEL PACIFICO, S.A. DE C.V.", .txtRemolcadores.Text)
-            Assert.Equal(New Date(2026, 12, 18, 14, 0, 0), .cmbFechaZarpe.Value)
+            Assert.Equal("SERVICIOS PORTUARIOS DEL PACIFICO, S.A. DE C.V.", .cmbRemolcadores.Text)
+            Assert.Equal(New Date(2026, 12, 18, 14, 0, 0), .dtpFechaZarpe.Value)
             Assert.Equal(New Object() {120.5, 85.0, 640.0, 12.5, 275.3}, {.txtFreshWater.Value, .txtDisel.Value, .txtCombustible.Value, .txtCaladoPopa.Value, .txtEslora.Value})
             Assert.Equal({"0", "1500", "3", "42000"}, {.txtPasajerosPuerto.Text, .txtCargaPuerto.Text, .totalPasajeros.Text, .totalCarga.Text})
             Assert.Equal("ZARPE CON PRACTICO", .txtNota.Text)
@@ -119,7 +119,7 @@ Public Class TrabajosTests
             Assert.Equal("AV. TENIENTE AZUETA 9", .txtDireccionFac.Text)
             Assert.Equal("MSC030101AB1", .txtRfc.Text)
             Assert.Equal({"MSC MEXICO SA DE CV", "MME9503015K2", "AV. JUAREZ 100", "CENTRO", "28200", "3143311400", "MANZANILLO", "COLIMA"},
-                         {.txtFac.Text, .UltraTextEditor1.Text, .txtDomicilio.Text, .txtColonia.Text, .txtCp.Text, .txtTelefono.Text, .txtCiudad.Text, .txtEdo.Text})
+                         {.txtFac.Text, .txtRfcFacturacion.Text, .txtDomicilio.Text, .txtColonia.Text, .txtCp.Text, .txtTelefono.Text, .txtCiudad.Text, .txtEdo.Text})
             Assert.Equal(1, .UcArchivos1.Cuantos())
             Assert.Equal("manifiesto.pdf", .UcArchivos1.Descripcion(0))
         End With

@@ -2,7 +2,7 @@
 ''' The arrival-notice search: shows the notices of the document service (vessel, voyage, flag, ETF
 ''' date) and gives back the one chosen.
 ''' </summary>
-Public Class Dialog1
+Public Class DialogoAvisosDeArribo
     Inherits System.Windows.Forms.Form
 
     Private avisos As ClsAvisoArribo() = {}
